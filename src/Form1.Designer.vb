@@ -141,6 +141,7 @@ Partial Class Form1
         'dgv_Users
         '
         DataGridViewCellStyle9.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.dgv_Users.AllowUserToAddRows = False
         Me.dgv_Users.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle9
         Me.dgv_Users.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_Users.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells

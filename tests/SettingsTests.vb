@@ -1,0 +1,30 @@
+Public Class SettingsTests
+
+    <Fact>
+    Public Sub SaveSetsRootsOfRunningWindow()
+        Dim saved As New LogFolders()
+        Dim f = saved.Start()
+        Try
+            f.SettingsToolStripMenuItem1.PerformClick()
+            Dim s = UserLogViewer.My.MyProject.Forms.Settings
+            Assert.True(s.Visible)
+            Assert.Equal(saved.LogonRoot, s.txt_UserLogonsRoot.Text)
+            Assert.Equal(saved.LogoffRoot, s.txt_UserLogoffsRoot.Text)
+
+            Dim other As New LogFolders()
+            LogFolders.Write(other.LogonRoot, "carol", LogFolders.Line("PC07", -1, 9))
+            s.txt_UserLogonsRoot.Text = other.LogonRoot
+            s.txt_UserLogoffsRoot.Text = other.LogoffRoot
+            s.btn_Save.PerformClick()
+            Assert.True(s.IsDisposed)
+            Assert.Equal(other.LogoffRoot, UserLogViewer.My.Settings.UserLogoffsRoot)
+
+            f.btn_RefreshCombo.PerformClick()
+            Assert.Equal({"alice", "bob", "carol"}, f.cmb_1.Items.Cast(Of String)().ToArray())
+            f.cmb_1.SelectedItem = "carol"
+            Assert.Equal({"PC07"}, LogFolders.Column(f, "Workstation"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+End Class
