@@ -8,6 +8,7 @@ Public Class Form1Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         f.Dispose()
+        Directory.Delete(logs.Root, True)
     End Sub
 
     <Fact>

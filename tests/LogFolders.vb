@@ -2,13 +2,13 @@
 ' alice has logons on PC01 (2 days ago) and PC02 (10 days ago) and one logoff on PC01 (2 days ago);
 ' bob has one logon on PC03 and no logoff file; _OLD is to be skipped.
 Public Class LogFolders
+    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Public ReadOnly LogonRoot As String
     Public ReadOnly LogoffRoot As String
 
     Public Sub New()
-        Dim root = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        LogonRoot = Path.Combine(root, "logon")
-        LogoffRoot = Path.Combine(root, "logoff")
+        LogonRoot = Path.Combine(Root, "logon")
+        LogoffRoot = Path.Combine(Root, "logoff")
         Directory.CreateDirectory(Path.Combine(LogonRoot, "_OLD"))
         Write(LogonRoot, "alice", Line("PC01", -2, 9), Line("PC02", -10, 9))
         Write(LogoffRoot, "alice", Line("PC01", -2, 17))

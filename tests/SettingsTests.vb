@@ -3,6 +3,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub SaveSetsRootsOfRunningWindow()
         Dim saved As New LogFolders()
+        Dim other As New LogFolders()
         Dim f = saved.Start()
         Try
             f.SettingsToolStripMenuItem1.PerformClick()
@@ -11,7 +12,6 @@ Public Class SettingsTests
             Assert.Equal(saved.LogonRoot, s.txt_UserLogonsRoot.Text)
             Assert.Equal(saved.LogoffRoot, s.txt_UserLogoffsRoot.Text)
 
-            Dim other As New LogFolders()
             LogFolders.Write(other.LogonRoot, "carol", LogFolders.Line("PC07", -1, 9))
             s.txt_UserLogonsRoot.Text = other.LogonRoot
             s.txt_UserLogoffsRoot.Text = other.LogoffRoot
@@ -25,6 +25,8 @@ Public Class SettingsTests
             Assert.Equal({"PC07"}, LogFolders.Column(f, "Workstation"))
         Finally
             f.Dispose()
+            Directory.Delete(saved.Root, True)
+            Directory.Delete(other.Root, True)
         End Try
     End Sub
 End Class
