@@ -23,10 +23,15 @@ Public Class Form1Tests
         f.btn_RefreshCombo.PerformClick()
         Assert.Equal({"aaron", "alice", "bob"}, f.cmb_1.Items.Cast(Of String)().ToArray())
         Assert.Equal("3", f.lbl_count.Text)
+        f.UserLogonRoot = ""
+        f.btn_RefreshCombo.PerformClick()
+        Assert.Equal("3", f.lbl_count.Text)
     End Sub
 
     <Fact>
     Public Sub LoadUserFillsGridCountsAndWorkstations()
+        LogFolders.Write(logs.LogonRoot, "alice", "")
+        LogFolders.Write(logs.LogoffRoot, "alice", "PC09")
         f.cmb_1.SelectedItem = "alice"
         Assert.Equal({"alice", "alice", "alice"}, LogFolders.Column(f, "Username"))
         Assert.Equal({"Logon", "Logon", "Logout"}, LogFolders.Column(f, "Type"))
