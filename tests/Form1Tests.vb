@@ -44,18 +44,13 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub UserWithoutLogoffFileShowsLogonsOnly()
-        f.cmb_1.SelectedItem = "bob"
-        Assert.Equal({"Logon"}, LogFolders.Column(f, "Type"))
-        Assert.Equal("1", f.label_Logons.Text)
-        Assert.Equal("0", f.label_Logoffs.Text)
-    End Sub
-
-    <Fact>
     Public Sub SecondUserReplacesFirst()
         f.cmb_1.SelectedItem = "alice"
         f.cmb_1.SelectedItem = "bob"
         Assert.Equal({"bob"}, LogFolders.Column(f, "Username"))
+        Assert.Equal({"Logon"}, LogFolders.Column(f, "Type"))
+        Assert.Equal("1", f.label_Logons.Text)
+        Assert.Equal("0", f.label_Logoffs.Text)
         Assert.Equal({"All Systems", "PC03"}, f.cmb_Workstations.Items.Cast(Of String)().ToArray())
     End Sub
 
