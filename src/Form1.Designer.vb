@@ -28,7 +28,7 @@ Partial Class Form1
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.Label1 = New System.Windows.Forms.Label()
         Me.btn_RefeshSearch = New System.Windows.Forms.Button()
-        Me.cmb_1 = New System.Windows.Forms.ComboBox()
+        Me.cmb_Usernames = New System.Windows.Forms.ComboBox()
         Me.btn_RefreshCombo = New System.Windows.Forms.Button()
         Me.lbl_count = New System.Windows.Forms.Label()
         Me.dsUsers = New System.Data.DataSet()
@@ -87,13 +87,13 @@ Partial Class Form1
         Me.btn_RefeshSearch.Text = "Refresh  Selected User"
         Me.btn_RefeshSearch.UseVisualStyleBackColor = True
         '
-        'cmb_1
+        'cmb_Usernames
         '
-        Me.cmb_1.FormattingEnabled = True
-        Me.cmb_1.Location = New System.Drawing.Point(9, 30)
-        Me.cmb_1.Name = "cmb_1"
-        Me.cmb_1.Size = New System.Drawing.Size(241, 21)
-        Me.cmb_1.TabIndex = 4
+        Me.cmb_Usernames.FormattingEnabled = True
+        Me.cmb_Usernames.Location = New System.Drawing.Point(9, 30)
+        Me.cmb_Usernames.Name = "cmb_Usernames"
+        Me.cmb_Usernames.Size = New System.Drawing.Size(241, 21)
+        Me.cmb_Usernames.TabIndex = 4
         '
         'btn_RefreshCombo
         '
@@ -189,7 +189,7 @@ Partial Class Form1
         Me.SplitContainer1.Panel1.Controls.Add(Me.lbl_count)
         Me.SplitContainer1.Panel1.Controls.Add(Me.btn_RefeshSearch)
         Me.SplitContainer1.Panel1.Controls.Add(Me.btn_RefreshCombo)
-        Me.SplitContainer1.Panel1.Controls.Add(Me.cmb_1)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.cmb_Usernames)
         '
         'SplitContainer1.Panel2
         '
@@ -388,7 +388,7 @@ Partial Class Form1
     End Sub
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents btn_RefeshSearch As System.Windows.Forms.Button
-    Friend WithEvents cmb_1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb_Usernames As System.Windows.Forms.ComboBox
     Friend WithEvents btn_RefreshCombo As System.Windows.Forms.Button
     Friend WithEvents lbl_count As System.Windows.Forms.Label
     Friend WithEvents dsUsers As System.Data.DataSet

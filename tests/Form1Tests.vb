@@ -13,7 +13,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub StartListsUsersSortedWithoutOld()
-        Assert.Equal({"alice", "bob"}, f.cmb_1.Items.Cast(Of String)().ToArray())
+        Assert.Equal({"alice", "bob"}, f.cmb_Usernames.Items.Cast(Of String)().ToArray())
         Assert.Equal("2", f.lbl_count.Text)
     End Sub
 
@@ -21,7 +21,7 @@ Public Class Form1Tests
     Public Sub RefreshUserListShowsNewFolder()
         Directory.CreateDirectory(Path.Combine(logs.LogonRoot, "aaron"))
         f.btn_RefreshCombo.PerformClick()
-        Assert.Equal({"aaron", "alice", "bob"}, f.cmb_1.Items.Cast(Of String)().ToArray())
+        Assert.Equal({"aaron", "alice", "bob"}, f.cmb_Usernames.Items.Cast(Of String)().ToArray())
         Assert.Equal("3", f.lbl_count.Text)
         f.UserLogonRoot = ""
         f.btn_RefreshCombo.PerformClick()
@@ -32,7 +32,7 @@ Public Class Form1Tests
     Public Sub LoadUserFillsGridCountsAndWorkstations()
         LogFolders.Write(logs.LogonRoot, "alice", "")
         LogFolders.Write(logs.LogoffRoot, "alice", "PC09")
-        f.cmb_1.SelectedItem = "alice"
+        f.cmb_Usernames.SelectedItem = "alice"
         Assert.Equal({"alice", "alice", "alice"}, LogFolders.Column(f, "Username"))
         Assert.Equal({"Logon", "Logon", "Logout"}, LogFolders.Column(f, "Type"))
         Assert.Equal({"PC01", "PC02", "PC01"}, LogFolders.Column(f, "Workstation"))
@@ -45,8 +45,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SecondUserReplacesFirst()
-        f.cmb_1.SelectedItem = "alice"
-        f.cmb_1.SelectedItem = "bob"
+        f.cmb_Usernames.SelectedItem = "alice"
+        f.cmb_Usernames.SelectedItem = "bob"
         Assert.Equal({"bob"}, LogFolders.Column(f, "Username"))
         Assert.Equal({"Logon"}, LogFolders.Column(f, "Type"))
         Assert.Equal("1", f.label_Logons.Text)
@@ -56,7 +56,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub RefreshSelectedUserShowsAppendedLine()
-        f.cmb_1.SelectedItem = "alice"
+        f.cmb_Usernames.SelectedItem = "alice"
         LogFolders.Write(logs.LogoffRoot, "alice", LogFolders.Line("PC02", -1, 17))
         f.btn_RefeshSearch.PerformClick()
         Assert.Equal({"Logon", "Logon", "Logout", "Logout"}, LogFolders.Column(f, "Type"))
@@ -64,7 +64,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub TypeButtonsFilterLogonsAndLogouts()
-        f.cmb_1.SelectedItem = "alice"
+        f.cmb_Usernames.SelectedItem = "alice"
         f.btn_HideLogoffs.PerformClick()
         Assert.Equal({"Logon", "Logon"}, LogFolders.Column(f, "Type"))
         f.btn_HideLogon.PerformClick()
@@ -75,7 +75,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub TimeFrameKeepsLinesSinceMidnight()
-        f.cmb_1.SelectedItem = "alice"
+        f.cmb_Usernames.SelectedItem = "alice"
         LogFolders.Write(logs.LogonRoot, "alice", LogFolders.Line("PC01", -7, 0), LogFolders.Line("PC01", -8, 23))
         f.btn_RefeshSearch.PerformClick()
         f.cmb_TimeFrame.SelectedItem = "1 Week"
@@ -85,7 +85,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub WorkstationFilterThenAllSystems()
-        f.cmb_1.SelectedItem = "alice"
+        f.cmb_Usernames.SelectedItem = "alice"
         f.cmb_Workstations.SelectedItem = "PC02"
         Assert.Equal({"PC02"}, LogFolders.Column(f, "Workstation"))
         f.cmb_Workstations.SelectedItem = "All Systems"
@@ -94,7 +94,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub UpdatedAtFollowsLogonFile()
-        f.cmb_1.SelectedItem = "alice"
+        f.cmb_Usernames.SelectedItem = "alice"
         Dim changed = New Date(2025, 3, 4, 5, 6, 7)
         File.SetLastWriteTime(LogFolders.LogFile(logs.LogonRoot, "alice"), changed)
         Dim until = Date.Now.AddSeconds(5)

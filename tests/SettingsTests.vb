@@ -20,8 +20,8 @@ Public Class SettingsTests
             Assert.Equal(other.LogoffRoot, UserLogViewer.My.Settings.UserLogoffsRoot)
 
             f.btn_RefreshCombo.PerformClick()
-            Assert.Equal({"alice", "bob", "carol"}, f.cmb_1.Items.Cast(Of String)().ToArray())
-            f.cmb_1.SelectedItem = "carol"
+            Assert.Equal({"alice", "bob", "carol"}, f.cmb_Usernames.Items.Cast(Of String)().ToArray())
+            f.cmb_Usernames.SelectedItem = "carol"
             Assert.Equal({"PC07"}, LogFolders.Column(f, "Workstation"))
         Finally
             f.Dispose()
