@@ -6,7 +6,7 @@ Public Class SettingsTests
         Dim other As New LogFolders()
         Dim f = saved.Start()
         Try
-            f.SettingsToolStripMenuItem1.PerformClick()
+            f.SettingsToolStripMenuItem.PerformClick()
             Dim s = UserLogViewer.My.MyProject.Forms.Settings
             Assert.True(s.Visible)
             Assert.Equal(saved.LogonRoot, s.txt_UserLogonsRoot.Text)
